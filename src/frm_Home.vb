@@ -9,7 +9,7 @@ Public Class frm_Home
     Private Const SPIF_UPDATEINIFILE = &H1
 
     Public updFileLocal As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\updating.txt"
-    Public updFileRemote As String = "https://updates.example/RetinaViewer/retinaViewer.upd"
+    Public updFileRemote As String = My.Settings.updFileRemote
     Public updLine As String
     Public photoURL As String
     Public updURL As String
@@ -203,7 +203,7 @@ Public Class frm_Home
                     fpath.EndsWith(".gif") Or _
                     fpath.EndsWith(".retina") Then
                     ' Items hold full paths, so the other handlers can open them directly.
-                    ListBox1.Items.Add(imageFolder.ToString & "\" & fname.ToString)
+                    ListBox1.Items.Add(System.IO.Path.Combine(imageFolder.ToString, fname.ToString))
                 End If
             Next
 
@@ -235,6 +235,7 @@ Public Class frm_Home
                 CopyToClipboardToolStripMenuItem.Enabled = True
                 ShowInExplorerToolStripMenuItem.Enabled = True
                 SetAsWallpaperToolStripMenuItem.Enabled = True
+                TransparencyToolStripMenuItem.Enabled = True
             Catch
                 pnlSplash.Show()
                 pnlSplash.SendToBack()
