@@ -33,7 +33,7 @@ Public Class HomeTests
         MySettings.Default.firstTime = True
         MySettings.Default.maximized = True
         Dim form As frm_Home = Home()
-        Dim welcomed, state, splash As Object
+        Dim welcomed As Object = Nothing, state As Object = Nothing, splash As Object = Nothing
         ' The dialog opens from Home_Load, before the window is mapped: Mono 6.8 on 64 bits reads a
         ' mapped window's WindowState as Normal whatever it is (see the README).
         WhenShown(Of frm_FirstTime)(Sub(dialog)
@@ -56,7 +56,7 @@ Public Class HomeTests
     Sub ImageOnTheCommandLineIsListedAndShown()
         Directory.SetCurrentDirectory(Pictures)
         Dim form As frm_Home = Home()
-        Dim loading, title, path, listed, enabled As Object
+        Dim loading As Object = Nothing, title As Object = Nothing, path As Object = Nothing, listed As Object = Nothing, enabled As Object = Nothing
         WhenReady(Function() form.Visible, Sub() loading = form.pbxLoading.Visible AndAlso form.lblStatus.Visible)
         WhenReady(Function() form.Text <> "RetinaPhoto Viewer", Sub()
                                                                     title = form.Text
