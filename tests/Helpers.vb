@@ -115,3 +115,21 @@ Module Helpers
     End Function
 
 End Module
+
+''' <summary>
+''' Each test starts past the first run with a window that was not maximized, and its main window
+''' is disposed after it.
+''' </summary>
+Public MustInherit Class ViewerTest
+    Implements IDisposable
+
+    Protected Sub New()
+        Global.RetinaViewer.My.MySettings.Default.firstTime = False
+        Global.RetinaViewer.My.MySettings.Default.maximized = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Global.RetinaViewer.My.MyProject.Forms.frm_Home = Nothing
+    End Sub
+
+End Class

@@ -5,16 +5,7 @@ Imports RetinaViewer.My
 ''' The main window's jobs, each run through frm_Home's own handlers and menu items.
 ''' </summary>
 Public Class HomeTests
-    Implements IDisposable
-
-    Public Sub New()
-        MySettings.Default.firstTime = False
-        MySettings.Default.maximized = False
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        MyProject.Forms.frm_Home = Nothing
-    End Sub
+    Inherits ViewerTest
 
     ''' <summary>Shows the main window listing the dropped files, as a user's drop does.</summary>
     Private Function Dropped(ParamArray names As String()) As frm_Home

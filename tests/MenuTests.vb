@@ -5,22 +5,16 @@ Imports RetinaViewer.My
 ''' The context menu's jobs on a shown image, and the update check behind Check for Updates.
 ''' </summary>
 Public Class MenuTests
-    Implements IDisposable
+    Inherits ViewerTest
 
     Private ReadOnly form As frm_Home
 
     ''' <summary>The main window, showing a.png as when it is opened from the command line.</summary>
     Public Sub New()
-        MySettings.Default.firstTime = False
-        MySettings.Default.maximized = False
         form = Home()
         form.photoURL = Picture("a.png")
         form.Show()
         Pump(Function() form.Text = "Retina Photo - a.png")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        MyProject.Forms.frm_Home = Nothing
     End Sub
 
     <Fact>

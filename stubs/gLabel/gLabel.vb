@@ -12,12 +12,11 @@ Namespace gLabel
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             If Not ShadowOffset.IsEmpty Then
                 Dim align As String = TextAlign.ToString()
-                Dim format As New StringFormat()
-                format.Alignment = If(align.EndsWith("Left"), StringAlignment.Near, If(align.EndsWith("Right"), StringAlignment.Far, StringAlignment.Center))
-                format.LineAlignment = If(align.StartsWith("Top"), StringAlignment.Near, If(align.StartsWith("Bottom"), StringAlignment.Far, StringAlignment.Center))
                 Dim area As Rectangle = ClientRectangle
                 area.Offset(ShadowOffset)
-                Using shadow As New SolidBrush(ShadowColor)
+                Using format As New StringFormat(), shadow As New SolidBrush(ShadowColor)
+                    format.Alignment = If(align.EndsWith("Left"), StringAlignment.Near, If(align.EndsWith("Right"), StringAlignment.Far, StringAlignment.Center))
+                    format.LineAlignment = If(align.StartsWith("Top"), StringAlignment.Near, If(align.StartsWith("Bottom"), StringAlignment.Far, StringAlignment.Center))
                     e.Graphics.DrawString(Text, Font, shadow, area, format)
                 End Using
             End If
