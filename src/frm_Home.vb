@@ -32,15 +32,15 @@ Public Class frm_Home
             Dim imagesList() As String
             imagesList = e.Data.GetData(DataFormats.FileDrop)
             For Each fPath As String In imagesList
-                If fPath.EndsWith(".png") Or _
-                    fPath.EndsWith(".jpg") Or _
-                    fPath.EndsWith(".jpeg") Or _
-                    fPath.EndsWith(".jpe") Or _
-                    fPath.EndsWith(".tif") Or _
-                    fPath.EndsWith(".tiff") Or _
-                    fPath.EndsWith(".bmp") Or _
-                    fPath.EndsWith(".gif") Or _
-                    fPath.EndsWith(".retina") Then
+                If fPath.ToLower.EndsWith(".png") Or _
+                    fPath.ToLower.EndsWith(".jpg") Or _
+                    fPath.ToLower.EndsWith(".jpeg") Or _
+                    fPath.ToLower.EndsWith(".jpe") Or _
+                    fPath.ToLower.EndsWith(".tif") Or _
+                    fPath.ToLower.EndsWith(".tiff") Or _
+                    fPath.ToLower.EndsWith(".bmp") Or _
+                    fPath.ToLower.EndsWith(".gif") Or _
+                    fPath.ToLower.EndsWith(".retina") Then
                     ListBox1.Items.Add(fPath)
                     ' After the first match the index is already 0, so later adds raise no further
                     ' SelectedIndexChanged. Only the first dropped image is loaded.
@@ -140,9 +140,8 @@ Public Class frm_Home
 
         If e.KeyCode = Keys.Left = True Then
             Try
-                ' At the first item this sets -1, which clears the selection instead of throwing.
-                ' The change handler ignores a null item.
-                ListBox1.SelectedIndex -= 1
+                ' At the first item the selection stays, so stepping stops there.
+                If ListBox1.SelectedIndex > 0 Then ListBox1.SelectedIndex -= 1
             Catch ex As Exception
             End Try
         End If
@@ -223,6 +222,7 @@ Public Class frm_Home
                 ' New Bitmap throws for a missing or non-image file, which sends control to the
                 ' splash and error path below.
                 Me.BackgroundImage = New Bitmap(ListBox1.SelectedItem.ToString)
+                photoURL = ListBox1.SelectedItem.ToString
                 Me.Text = "Retina Photo - " & My.Computer.FileSystem.GetName(ListBox1.SelectedItem.ToString)
                 ' SelectedIndex is zero-based and the + runs before the & joins. The third of
                 ' twelve items shows "(3 \ 12) " followed by the path.
@@ -286,7 +286,7 @@ Public Class frm_Home
     End Sub
 
     Private Sub ShowInExplorerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowInExplorerToolStripMenuItem.Click
-        ' The folder comes from photoURL, not from the selected list item.
+        ' The folder comes from photoURL, the shown image.
         Dim setPath As String = IO.Path.GetDirectoryName(photoURL)
         ' The quotes keep a folder path that contains spaces as one argument.
         Process.Start("explorer.exe", """" & setPath & """")
@@ -294,6 +294,7 @@ Public Class frm_Home
 
     Private Sub tmrChange_Tick(sender As Object, e As EventArgs) Handles tmrChange.Tick
         pbxLoading.Hide()
+        tmrChange.Stop()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -308,6 +309,7 @@ Public Class frm_Home
 
     Private Sub SetAsWallpaperToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SetAsWallpaperToolStripMenuItem.Click
         Dim sImageAsStr As String
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
         sImageAsStr = ListBox1.SelectedItem.ToString()
         SystemParametersInfo(SPI_SETDESKWALLPAPER, _
             0, sImageAsStr, _
@@ -320,11 +322,11 @@ Public Class frm_Home
     Private Sub DonateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DonateToolStripMenuItem.Click
         Dim helpLink As String = "http://meldanex.example"
         System.Diagnostics.Process.Start(helpLink)
-        End
+        Me.Close()
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
-        End
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -83,6 +83,10 @@ Module Helpers
     End Sub
 
     <DllImport("libc")>
+    Sub _exit(status As Integer)
+    End Sub
+
+    <DllImport("libc")>
     Private Function dup(fd As Integer) As Integer
     End Function
 
@@ -123,12 +127,21 @@ End Module
 Public MustInherit Class ViewerTest
     Implements IDisposable
 
+    Private Shared running As Boolean
+
+    ''' <summary>An End in the program would stop the test run with exit code 0: it fails it.</summary>
+    Shared Sub New()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If running Then _exit(1)
+    End Sub
+
     Protected Sub New()
+        running = True
         Global.RetinaViewer.My.MySettings.Default.firstTime = False
         Global.RetinaViewer.My.MySettings.Default.maximized = False
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        running = False
         Global.RetinaViewer.My.MyProject.Forms.frm_Home = Nothing
     End Sub
 

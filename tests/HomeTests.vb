@@ -80,9 +80,14 @@ Public Class HomeTests
 
     <Fact>
     Sub DroppedImageFilesAreListedAndTheFirstIsShown()
-        Dim form As frm_Home = Dropped("notes.txt", "b.jpg", "a.png")
-        Assert.Equal({Picture("b.jpg"), Picture("a.png")}, form.ListBox1.Items.Cast(Of String)())
-        Assert.Equal("Retina Photo - b.jpg", form.Text)
+        Dim upper As String = Path.Combine(Path.GetTempPath(), "B.JPG")
+        File.Copy(Picture("b.jpg"), upper, True)
+        Dim form As frm_Home = Dropped("notes.txt", upper, "a.png")
+        Assert.Equal({upper, Picture("a.png")}, form.ListBox1.Items.Cast(Of String)())
+        Assert.Equal("Retina Photo - B.JPG", form.Text)
+        ' A drop with no image in it empties the list: Set As Wallpaper then has nothing to hand on.
+        Dropped("notes.txt")
+        form.SetAsWallpaperToolStripMenuItem.PerformClick()
     End Sub
 
     <Fact>
@@ -97,7 +102,6 @@ Public Class HomeTests
         press(Keys.Left)
         press(Keys.Left)
         Assert.Equal("Retina Photo - a.png", form.Text)
-        press(Keys.Right)
         Assert.Equal(0, form.ListBox1.SelectedIndex)
         press(Keys.Escape)
         Assert.True(form.IsDisposed)
@@ -123,13 +127,13 @@ Public Class HomeTests
     End Sub
 
     <Fact>
-    Sub ClosingSavesTheMaximizedStateAndDeletesTheUpdateFile()
+    Sub ExitSavesTheMaximizedStateAndDeletesTheUpdateFile()
         Dim form As frm_Home = Home()
         ' A window that is not mapped, whose WindowState Mono reads right (see the first test).
         Assert.NotEqual(IntPtr.Zero, form.Handle)
         form.WindowState = FormWindowState.Maximized
         File.WriteAllText(form.updFileLocal, "2.0")
-        form.Close()
+        form.ExitToolStripMenuItem.PerformClick()
         Assert.True(MySettings.Default.maximized)
         Assert.False(File.Exists(form.updFileLocal))
     End Sub

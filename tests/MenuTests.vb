@@ -35,9 +35,12 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub SetAsWallpaperHandsTheImagePathToUser32()
+    Sub SetAsWallpaperHandsTheShownImagesPathToUser32AndKeepsItShown()
+        form.ListBox1.SelectedItem = Picture("b.jpg")
         Dim output As String = Printed(AddressOf form.SetAsWallpaperToolStripMenuItem.PerformClick, "SystemParametersInfoA")
-        Assert.Contains("SystemParametersInfoA 20 " & Picture("a.png"), output)
+        Assert.Contains("SystemParametersInfoA 20 " & Picture("b.jpg"), output)
+        Pump(Function() Not form.tmrLoad.Enabled)
+        Assert.Equal("Retina Photo - b.jpg", form.Text)
     End Sub
 
     <Fact>
