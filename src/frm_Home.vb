@@ -184,7 +184,6 @@ Public Class frm_Home
     Sub GetFileList()
         Try
             Dim imageFolder As String = System.IO.Path.GetDirectoryName(photoURL)
-            Dim imagesDir As System.IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(imageFolder)
             Dim imagesDirInfo As New System.IO.DirectoryInfo(imageFolder)
             Dim imageFiles() As System.IO.FileInfo = imagesDirInfo.GetFiles()
             Dim fname As System.IO.FileInfo
@@ -202,7 +201,7 @@ Public Class frm_Home
                     fpath.EndsWith(".gif") Or _
                     fpath.EndsWith(".retina") Then
                     ' Items hold full paths, so the other handlers can open them directly.
-                    ListBox1.Items.Add(System.IO.Path.Combine(imageFolder.ToString, fname.ToString))
+                    ListBox1.Items.Add(System.IO.Path.Combine(imageFolder, fname.ToString))
                 End If
             Next
 
