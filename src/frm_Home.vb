@@ -128,7 +128,7 @@ Public Class frm_Home
             Exit Sub
         End If
 
-        If e.KeyCode = Keys.Right = True Then
+        If e.KeyCode = Keys.Right Then
             Try
                 ' Going past the last item throws ArgumentOutOfRangeException, which is swallowed,
                 ' so stepping stops at the end.
@@ -138,7 +138,7 @@ Public Class frm_Home
             Exit Sub
         End If
 
-        If e.KeyCode = Keys.Left = True Then
+        If e.KeyCode = Keys.Left Then
             Try
                 ' At the first item the selection stays, so stepping stops there.
                 If ListBox1.SelectedIndex > 0 Then ListBox1.SelectedIndex -= 1
@@ -150,7 +150,7 @@ Public Class frm_Home
 
     Private Sub Home_DoubleClick(sender As Object, e As EventArgs) Handles MyBase.DoubleClick
         My.Settings.Save()
-        If Me.FormBorderStyle = FormBorderStyle.Sizable = True Then
+        If Me.FormBorderStyle = FormBorderStyle.Sizable Then
             ' Leave the maximized state first, or the new Size and Location are not applied to the
             ' visible window.
             Me.WindowState = FormWindowState.Normal
