@@ -8,7 +8,7 @@ Public Class frm_Transparency
         ' The slider runs 25 to 50, so opacity spans 0.5 to 1.0; for example 25 gives 0.5.
         frm_Home.Opacity = (Me.TrackBar1.Value * 2) / 100
         frm_Home.Refresh()
-        Me.GLabel1.Text = (CStr((Me.TrackBar1.Value / 100) * 2))
+        Me.GLabel1.Text = CStr(Me.TrackBar1.Value / 100 * 2)
     End Sub
 
 End Class
