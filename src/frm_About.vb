@@ -19,11 +19,10 @@ Public Class frm_About
     End Sub
 
     Private Sub btnDonate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDonate.Click
-        Dim P As System.Diagnostics.Process 'Create process variable
         Dim URL As String
         URL = "http://donate.viewer.example"
         ' The End that follows quits the whole application once the page is launched.
-        P = System.Diagnostics.Process.Start(URL) 'Begin process
+        System.Diagnostics.Process.Start(URL) 'Begin process
         End 'Kill parent app (RetinaPhoto Viewer)
     End Sub
 End Class

@@ -33,12 +33,11 @@ Public Class frm_Update
     End Sub
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
-        Dim P As System.Diagnostics.Process 'Creates process variable
         Dim DLLocation As String
         ' UpdURL must be assigned before this click; the End below then quits the whole
         ' application.
         DLLocation = UpdURL.ToString
-        P = System.Diagnostics.Process.Start(DLLocation) 'Begin process
+        System.Diagnostics.Process.Start(DLLocation) 'Begin process
         End 'Kill parent app (RetinaPhoto Viewer)
     End Sub
 
