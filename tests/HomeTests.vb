@@ -67,6 +67,9 @@ Public Class HomeTests
     <Fact>
     Sub OpenImageReplacesTheListAndShowsTheChosenImage()
         Dim form As frm_Home = Dropped("b.jpg")
+        ' Mono's dialog deadlocks when Open is clicked while it still makes thumbnails of the
+        ' folder's images, so it opens on a folder without any.
+        form.OpenPhoto.InitialDirectory = Directory.CreateDirectory(Picture("empty")).FullName
         WhenReady(Function() Application.OpenForms.Count > 1, Sub()
                                                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().First(Function(open) open IsNot form)
                                                                   dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown).Text = Picture("a.png")
