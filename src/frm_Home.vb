@@ -32,15 +32,16 @@ Public Class frm_Home
             Dim imagesList() As String
             imagesList = e.Data.GetData(DataFormats.FileDrop)
             For Each fPath As String In imagesList
-                If fPath.ToLower.EndsWith(".png") Or _
-                    fPath.ToLower.EndsWith(".jpg") Or _
-                    fPath.ToLower.EndsWith(".jpeg") Or _
-                    fPath.ToLower.EndsWith(".jpe") Or _
-                    fPath.ToLower.EndsWith(".tif") Or _
-                    fPath.ToLower.EndsWith(".tiff") Or _
-                    fPath.ToLower.EndsWith(".bmp") Or _
-                    fPath.ToLower.EndsWith(".gif") Or _
-                    fPath.ToLower.EndsWith(".retina") Then
+                Dim lowerPath As String = fPath.ToLower
+                If lowerPath.EndsWith(".png") Or _
+                    lowerPath.EndsWith(".jpg") Or _
+                    lowerPath.EndsWith(".jpeg") Or _
+                    lowerPath.EndsWith(".jpe") Or _
+                    lowerPath.EndsWith(".tif") Or _
+                    lowerPath.EndsWith(".tiff") Or _
+                    lowerPath.EndsWith(".bmp") Or _
+                    lowerPath.EndsWith(".gif") Or _
+                    lowerPath.EndsWith(".retina") Then
                     ListBox1.Items.Add(fPath)
                     ' After the first match the index is already 0, so later adds raise no further
                     ' SelectedIndexChanged. Only the first dropped image is loaded.
